@@ -25,11 +25,6 @@ Partial Public Class indent_outletstockadjustment_aspx
     End Function
 
     '''<summary>
-    '''Span4 control.
-    '''</summary>
-    Protected WithEvents Span4 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
     '''__BuildControltxtItemAlias control.
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -46,11 +41,6 @@ Partial Public Class indent_outletstockadjustment_aspx
         Me.txtItemAlias.ID = "txtItemAlias"
         Return __ctrl
     End Function
-
-    '''<summary>
-    '''txtItemAlias control.
-    '''</summary>
-    Protected WithEvents txtItemAlias As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''__BuildControlSpan5 control.
@@ -72,11 +62,6 @@ Partial Public Class indent_outletstockadjustment_aspx
     End Function
 
     '''<summary>
-    '''Span5 control.
-    '''</summary>
-    Protected WithEvents Span5 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
     '''__BuildControltxtItemDesc control.
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -93,11 +78,6 @@ Partial Public Class indent_outletstockadjustment_aspx
         Me.txtItemDesc.ID = "txtItemDesc"
         Return __ctrl
     End Function
-
-    '''<summary>
-    '''txtItemDesc control.
-    '''</summary>
-    Protected WithEvents txtItemDesc As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''__BuildControlbtnSearchHistory control.
@@ -121,11 +101,6 @@ Partial Public Class indent_outletstockadjustment_aspx
     End Function
 
     '''<summary>
-    '''btnSearchHistory control.
-    '''</summary>
-    Protected WithEvents btnSearchHistory As Global.System.Web.UI.HtmlControls.HtmlInputButton
-
-    '''<summary>
     '''__BuildControlbtnSearchClear control.
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -145,11 +120,6 @@ Partial Public Class indent_outletstockadjustment_aspx
         __ctrl.Attributes.Add("style", "padding: 1px;")
         Return __ctrl
     End Function
-
-    '''<summary>
-    '''btnSearchClear control.
-    '''</summary>
-    Protected WithEvents btnSearchClear As Global.System.Web.UI.HtmlControls.HtmlInputButton
 
     '''<summary>
     '''__BuildControl__control284 control.
@@ -319,11 +289,6 @@ Partial Public Class indent_outletstockadjustment_aspx
     End Function
 
     '''<summary>
-    '''rptStockAdjustmentHistory control.
-    '''</summary>
-    Protected WithEvents rptStockAdjustmentHistory As Global.System.Web.UI.WebControls.Repeater
-
-    '''<summary>
     '''__BuildControl__control283 control.
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -423,11 +388,6 @@ Partial Public Class indent_outletstockadjustment_aspx
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    </div>" & ChrW(13) & ChrW(10) & "                "))
         Return __ctrl
     End Function
-
-    '''<summary>
-    '''divAdjHistory control.
-    '''</summary>
-    Protected WithEvents divAdjHistory As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
 End Class
 End Namespace
