@@ -46,7 +46,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                              "I.ITN_STRIP, I.ITN_PACK, I.ITC_MRPTYPE, I.ITC_PURTYPE, I.TX_CODE, T.TXC_DESC, T.TXN_SALPER FROM ITEM I " &
                              "LEFT JOIN CATEGORY C ON C.MCC_CODE = I.MCC_CODE LEFT JOIN TAX T ON T.TX_CODE = I.TX_CODE WHERE I.IT_CODE = @item", "@item", itemCode)
             End If
-            Return Query("SELECT ROW_NUMBER() OVER (ORDER BY S.ITD_EXPDATE, S.OS_ID) AS SLNO, " & BatchColumnsSql &
+            Return Query("SELECT ROW_NUMBER() OVER (ORDER BY S.ITD_EXPDATE, S.OS_ID) AS SLNO, '' AS REMARKS, 'O' AS ITC_NEW, '1' AS SAVED, '0' AS REMOVED, " & BatchColumnsSql &
                          "AND S.ITN_QTY * " & BreakQtySql & " + S.ITN_LOOSE > 0 ORDER BY S.ITD_EXPDATE, S.OS_ID",
                          "@outlet", outletCode, "@item", itemCode)
         End Function
