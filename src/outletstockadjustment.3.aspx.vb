@@ -89,7 +89,8 @@ Partial Class Indent_OutletStockAdjustment
 
                     rptNillBatchdetails.DataSource = _DtNillBatch
                     rptNillBatchdetails.DataBind()
-                    _genfun.RunScript(Me, "$('#divBatchDetails').css('display','none');$('#divBatchDetails').show();", True)
+                    divNillBatchDetails.Visible = True
+                    _genfun.RunScript(Me, "$('#divBatchDetails').css('display','none');$('#divNillBatchDetails').show();", True)
                 Else
                     _genfun.RunScript(Me, "ShowError('Warning','Nill Batch Not Found.');", True)
                 End If

@@ -8,7 +8,7 @@ Imports System.Text.RegularExpressions
 ''' Test helper: one browser session against the started site (SITE_URL). It posts the page as a
 ''' browser does: every enabled field with its current value, view state included, plus
 ''' __EVENTTARGET for an HtmlInputButton, name.x/name.y for an image button, or a submit
-''' button's name. Fields are named by the end of their name, index picking among repeats.
+''' button's name. Fields are named in full or by the end of their name.
 ''' </summary>
 Public Class PageClient
 
@@ -63,9 +63,9 @@ Public Class PageClient
         Return Fields().Select(Function(f) f.Key).Where(Function(n) n.EndsWith("$" & suffix) OrElse n = suffix).ToList()
     End Function
 
-    Public Function Value(ByVal suffix As String, Optional ByVal index As Integer = 0) As String
-        Dim name As String = Names(suffix)(index)
-        Return Fields().First(Function(f) f.Key = name).Value
+    Public Function Value(ByVal name As String) As String
+        Dim form = Fields()
+        Return form.First(Function(f) f.Key = name OrElse f.Key.EndsWith("$" & name)).Value
     End Function
 
     Public Function Values(ByVal suffix As String) As List(Of String)
@@ -78,19 +78,19 @@ Public Class PageClient
         Return name.Substring(0, name.Length - fieldSuffix.Length) & button
     End Function
 
-    ''' <summary>Posts the form; changes are suffix, value pairs (suffix#index picks a repeat).</summary>
+    ''' <summary>Posts the form; changes are name (or the end of the first such name), value pairs.</summary>
     Private Function Submit(ByVal target As String, ByVal extra As IEnumerable(Of KeyValuePair(Of String, String)), ByVal changes() As String) As PageClient
         Dim form = Fields()
         For i As Integer = 0 To changes.Length - 2 Step 2
-            Dim parts() As String = changes(i).Split("#"c)
-            Dim name As String = Names(parts(0))(If(parts.Length > 1, CInt(parts(1)), 0))
+            Dim name As String = If(form.Any(Function(f) f.Key = changes(i)), changes(i), Names(changes(i)).First())
             Dim position As Integer = form.FindIndex(Function(f) f.Key = name)
             form(position) = New KeyValuePair(Of String, String)(name, changes(i + 1))
         Next
         form.RemoveAll(Function(f) f.Key = "__EVENTTARGET")
         form.Add(New KeyValuePair(Of String, String)("__EVENTTARGET", target))
         form.AddRange(extra)
-        Response = _client.PostAsync(BaseUrl & PagePath, New FormUrlEncodedContent(form)).Result
+        Dim body As String = String.Join("&", form.Select(Function(f) WebUtility.UrlEncode(f.Key) & "=" & WebUtility.UrlEncode(f.Value)))
+        Response = _client.PostAsync(BaseUrl & PagePath, New StringContent(body, Text.Encoding.UTF8, "application/x-www-form-urlencoded")).Result
         Html = Response.Content.ReadAsStringAsync().Result
         Return Me
     End Function

@@ -4,13 +4,16 @@ Imports Mono.Data.Sqlite
 Namespace Cylaza.Mediware.CAS.Domain
 
     ''' <summary>
-    ''' Opens the module's SQLite database (web.config: DatabaseFile) and runs parameterised
+    ''' Opens the module's SQLite database (setting DatabaseFile) and runs parameterised
     ''' queries for the business classes.
     ''' </summary>
     Friend Module DataAccess
 
         Friend Function OpenConnection() As SqliteConnection
-            Dim connection As New SqliteConnection("Data Source=" & HttpContext.Current.Server.MapPath(ConfigurationManager.AppSettings("DatabaseFile")) & ";Version=3;")
+            ' A path under the site (~/...) or a file path.
+            Dim file As String = ConfigurationManager.AppSettings("DatabaseFile")
+            If file.StartsWith("~") Then file = HttpContext.Current.Server.MapPath(file)
+            Dim connection As New SqliteConnection("Data Source=" & file & ";Version=3;")
             connection.Open()
             Return connection
         End Function
