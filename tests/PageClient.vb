@@ -68,10 +68,6 @@ Public Class PageClient
         Return form.First(Function(f) f.Key = name OrElse f.Key.EndsWith("$" & name)).Value
     End Function
 
-    Public Function Values(ByVal suffix As String) As List(Of String)
-        Return Names(suffix).Select(Function(n) Fields().First(Function(f) f.Key = n).Value).ToList()
-    End Function
-
     ''' <summary>The name of a button beside a field, e.g. the footer's btnAdd beside hdnFootItCode.</summary>
     Public Function Beside(ByVal fieldSuffix As String, ByVal button As String, Optional ByVal index As Integer = 0) As String
         Dim name As String = Names(fieldSuffix)(index)
