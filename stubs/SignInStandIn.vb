@@ -18,7 +18,7 @@ Public Class SignInStandIn
 
     Public Sub ProcessRequest(ByVal context As HttpContext) Implements IHttpHandler.ProcessRequest
         Dim request As HttpRequest = context.Request
-        If Convert.ToString(request("UserName")).Trim.Length > 0 Then
+        If Not String.IsNullOrWhiteSpace(request("UserName")) Then
             context.Session("UserName") = request("UserName")
             context.Session("HoCode") = request("HoCode")
             context.Session("IndentOutletCode") = request("IndentOutletCode")

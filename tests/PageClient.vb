@@ -78,7 +78,8 @@ Public Class PageClient
     Private Function Submit(ByVal target As String, ByVal extra As IEnumerable(Of KeyValuePair(Of String, String)), ByVal changes() As String) As PageClient
         Dim form = Fields()
         For i As Integer = 0 To changes.Length - 2 Step 2
-            Dim name As String = If(form.Any(Function(f) f.Key = changes(i)), changes(i), Names(changes(i)).First())
+            Dim change As String = changes(i)
+            Dim name As String = If(form.Any(Function(f) f.Key = change), change, Names(change).First())
             Dim position As Integer = form.FindIndex(Function(f) f.Key = name)
             form(position) = New KeyValuePair(Of String, String)(name, changes(i + 1))
         Next
