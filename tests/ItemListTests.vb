@@ -46,7 +46,7 @@ Public Class ItemListTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRowRemovesTheItemAndRenumbers_ClearTxtEmptiesTheFooter()
+    Public Sub DeleteRowRemovesTheItemAndRenumbers_ClearTxtEmptiesTheFooter_ResetEmptiesTheList()
         Dim page As PageClient = ListWithTwoItems()
         page.ClickImage("RptrAdjustItem$ctl01$btnDelete")
         Assert.Equal({"RptrAdjustItem$ctl01$hdnItCode"}, page.Names("hdnItCode").Where(Function(n) n.StartsWith("RptrAdjustItem")))
@@ -58,6 +58,9 @@ Public Class ItemListTests
         Assert.Equal("", page.Value("txt_Item"))
         Assert.Equal("", page.Value("txt_ItemAlias"))
         Assert.Equal("I002", page.Value("RptrAdjustItem$ctl01$hdnItCode"))
+
+        page.Click("btnReset")
+        Assert.Empty(page.Names("hdnItName"))
     End Sub
 
 End Class

@@ -58,6 +58,9 @@ Public Class SaveHistoryTests
     Public Sub HistorySearchFindsByAliasAndDescriptionWithinTheDates()
         Dim batch As String = NewBatch()
         SaveItem("I001", batch, "history " & batch)
+        Dim opened As PageClient = PageClient.SignIn().Click("btnHistory")
+        Assert.Contains("History();", opened.Html)
+        Assert.Contains("history " & batch, opened.Html)
         Dim page As PageClient = History("PCM", "paracetamol")
         Assert.Contains("history " & batch, page.Html)
         Assert.DoesNotContain("CSY100", History("PCM").Html)
@@ -72,6 +75,9 @@ Public Class SaveHistoryTests
         Assert.Equal(Today, page.Value("txtToDate"))
         Assert.Contains("history " & batch, page.Html)
         Assert.Empty(page.Messages())
+        page.Click("btnReset", "txtItemAlias", "CSY", "txtToDate", yesterday)
+        Assert.Equal("", page.Value("txtItemAlias"))
+        Assert.Equal(Today, page.Value("txtToDate"))
     End Sub
 
     <Fact>
