@@ -12,6 +12,10 @@ Namespace Cylaza.Mediware.CAS.Domain
         ' Stock in pieces, as the page counts it: packs times break quantity plus loose pieces.
         Private Const BreakQtySql As String = "MAX(I.ITN_BREAKQTY, 1)"
 
+        ' A stock line with its break quantity, for ChangeStock; the condition follows.
+        Private Const StockLineSql As String = "SELECT S.OS_ID, S.ITN_QTY, S.ITN_LOOSE, " & BreakQtySql & " AS BREAKQTY FROM OUTLET_STOCK S " &
+            "JOIN ITEM I ON I.IT_CODE = S.IT_CODE WHERE "
+
         Private Const BatchColumnsSql As String =
             "S.IT_CODE, S.ITC_SLNO, S.SU_CODE, S.ITC_DOCNO, strftime('%d/%m/%Y', S.ITD_DOCDT) AS ITD_DOCDT, S.ITC_DOCTYPE, " &
             "I.ITN_STRIP, I.ITN_PACK, S.TX_CODE, S.ST_CODE, I.ITC_MRPTYPE, I.ITC_PURTYPE, S.ITN_ORIGINALMRP, SU.SUC_NAME, S.BATCH, " &
@@ -75,8 +79,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                     For Each line As StockAdjItemList In data.stockAdj
                         Dim stock As DataTable
                         If line.ItcNew = "O" Then
-                            stock = FillTable(connection, "SELECT S.OS_ID, S.ITN_QTY, S.ITN_LOOSE, " & BreakQtySql & " AS BREAKQTY FROM OUTLET_STOCK S " &
-                                              "JOIN ITEM I ON I.IT_CODE = S.IT_CODE WHERE S.OT_CODE = @outlet AND S.IT_CODE = @item AND S.ITC_DOCNO = @docno " &
+                            stock = FillTable(connection, StockLineSql & "S.OT_CODE = @outlet AND S.IT_CODE = @item AND S.ITC_DOCNO = @docno " &
                                               "AND S.ITC_DOCTYPE = @doctype AND S.ITD_DOCDT = @docdt AND S.ITC_SLNO = @slno",
                                               "@outlet", SessionOutlet, "@item", line.ItemCode, "@docno", line.Docno, "@doctype", line.Doctype,
                                               "@docdt", DbDate(line.Docdt), "@slno", line.ItcSlno)
@@ -92,8 +95,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                                        "@slno", line.ItcSlno, "@supplier", line.SuppCode, "@tax", line.TxCode, "@store", line.StoreCode, "@batch", line.Batch,
                                        "@expiry", DbDate(line.ExpiryDate), "@rate", line.PurRate, "@mrp", line.ItemMrp, "@orgmrp", line.OrgMRP).ExecuteNonQuery()
                             NewCommand(connection, "UPDATE OUTLET_STOCK SET ITC_DOCNO = 'ADJ' || OS_ID WHERE OS_ID = last_insert_rowid()").ExecuteNonQuery()
-                            stock = FillTable(connection, "SELECT S.OS_ID, S.ITN_QTY, S.ITN_LOOSE, " & BreakQtySql & " AS BREAKQTY FROM OUTLET_STOCK S " &
-                                              "JOIN ITEM I ON I.IT_CODE = S.IT_CODE WHERE S.OS_ID = last_insert_rowid()")
+                            stock = FillTable(connection, StockLineSql & "S.OS_ID = last_insert_rowid()")
                         End If
                         Dim change As Double = line.PhyQty * CDbl(stock.Rows(0)("BREAKQTY")) + Val(line.LooseQty)
                         If Not ChangeStock(connection, stock.Rows(0), If(line.ItcType = "S", -change, change)) Then
