@@ -635,6 +635,8 @@ Partial Class Indent_OutletStockAdjustment
                 ' The list is rebuilt without the item whose code matches the argument, and the
                 ' remaining rows are renumbered from 1. If no code matches, the list is simply
                 ' rebuilt and renumbered.
+                ' Each remaining row's nested batch repeater is then rebound from its own
+                ' BatchDetails table, so it keeps its batch lines.
                 Case "DeleteRow"
                     Dim cAdjItem As RepeaterItem
                     For Each cAdjItem In RptrAdjustItem.Items
@@ -735,6 +737,10 @@ Partial Class Indent_OutletStockAdjustment
                     dtCatItem.AcceptChanges()
                     RptrAdjustItem.DataSource = dtCatItem
                     RptrAdjustItem.DataBind()
+                    For Each cAdjItem In RptrAdjustItem.Items
+                        DirectCast(cAdjItem.FindControl("RptrAdjBatch"), Repeater).DataSource = DirectCast(dtCatItem.Rows(cAdjItem.ItemIndex)("BatchDetails"), DataTable)
+                        DirectCast(cAdjItem.FindControl("RptrAdjBatch"), Repeater).DataBind()
+                    Next
 
             End Select
         Catch ex As Exception

@@ -51,6 +51,7 @@ Public Class ItemListTests
         page.ClickImage("RptrAdjustItem$ctl01$btnDelete")
         Assert.Equal({"RptrAdjustItem$ctl01$hdnItCode"}, page.Names("hdnItCode").Where(Function(n) n.StartsWith("RptrAdjustItem")))
         Assert.Equal("I002", page.Value("RptrAdjustItem$ctl01$hdnItCode"))
+        Assert.Equal("2", page.Value("RptrAdjustItem$ctl01$RptrAdjBatch$ctl01$txtPQty"))
         Assert.Matches("width: 4%;"">\s*1\s*<input[^>]*hdnCatCode", page.Html)
 
         page.ClickImage(page.Beside("hdnFootItCode", "btnClear"), "hdnFootItCode", "I003", "txt_Item", "Insulin", "txt_ItemAlias", "INSGLA")
