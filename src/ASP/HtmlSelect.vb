@@ -2,10 +2,11 @@ Namespace ASP
 
     ''' <summary>
     ''' Mono compatibility: Mono's HtmlSelect empties its Items on every DataBind, even when it has
-    ''' no data source (ASP.NET keeps them), so the options the page class builds into the batch
-    ''' footer's cmbPurType and cmbMrpType vanish when rptBatchdetails is bound, and a new batch
-    ''' line then posts no purchase or MRP type. The page class names HtmlSelect unqualified inside
-    ''' this namespace, so it builds this one, which keeps its items when it has no data source.
+    ''' no data source (ASP.NET keeps them), so the options the page class builds into
+    ''' rptBatchdetails' cmbPurType and cmbMrpType, in its footer and in each batch row, vanish when
+    ''' it is bound: a new batch line then posts no purchase or MRP type, and the rows show none.
+    ''' The page class builds HtmlSelect unqualified inside this namespace, so it builds this one,
+    ''' which keeps its items when it has no data source.
     ''' </summary>
     Public Class HtmlSelect
         Inherits System.Web.UI.HtmlControls.HtmlSelect

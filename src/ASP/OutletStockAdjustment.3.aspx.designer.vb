@@ -128,7 +128,7 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __ctrl = New System.Web.UI.HtmlControls.HtmlSelect
+        __ctrl = New HtmlSelect
 
         __parser = __ctrl
 
@@ -263,7 +263,7 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor
 
-        __ctrl = New System.Web.UI.HtmlControls.HtmlSelect
+        __ctrl = New HtmlSelect
 
         __parser = __ctrl
 
