@@ -235,6 +235,12 @@ Partial Class Indent_OutletStockAdjustment
         End Try
     End Sub
 
+    ' The batch popup's close image hides the popup for good, as the confirm above does.
+    Protected Sub btnBatchClose_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles btnBatchClose.Click
+        divBatchDetails.Visible = False
+        _genfun.RunScript(Me, "hideOverLayDiv('btnBatchClose');", True)
+    End Sub
+
     ''' <summary>
     ''' Returns "" for DBNull or for any value that is neither a Date nor a String. A Date or a
     ''' valid "dd/MM/yyyy" string comes back as "dd/MM/yyyy".

@@ -456,6 +456,12 @@ Partial Class Indent_OutletStockAdjustment
         End Try
     End Sub
 
+    ' The nill popup's close image hides the nill popup and shows the batch popup again.
+    Protected Sub btnNillBatchClose_Click(sender As Object, e As ImageClickEventArgs) Handles btnNillBatchClose.Click
+        divNillBatchDetails.Visible = False
+        _genfun.RunScript(Me, "$('#divBatchDetails').show();", True)
+    End Sub
+
 
     ''' <summary>
     ''' Saves the adjustment and reports the outcome to the user.

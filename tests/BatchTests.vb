@@ -52,6 +52,18 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub BoxAndPackTypesShownOnTheRowAndKeptThroughItsEdit()
+        Dim page As PageClient = OpenBatches(PageClient.SignIn(), "I001")
+        Dim stocked As Integer = page.Names("txtBatch").Count
+        AddBatchLine(page, "cmbPurType", "B", "cmbMrpType", "P")
+        page.ClickImage(Row(stocked + 1, "imgEdit"))
+        page.ClickImage(page.Beside("txtFootBatch", "imgAdd"))
+        Assert.Equal("B", page.Value(Row(stocked + 1, "hidPurType")))
+        Assert.Equal("P", page.Value(Row(stocked + 1, "hidMrpType")))
+        Assert.Contains("<option selected=""selected"" value=""B"">Box</option>", page.Html)
+    End Sub
+
+    <Fact>
     Public Sub BatchLineRefusals()
         Dim page As PageClient = OpenBatches(PageClient.SignIn(), "I001")
         Dim refusals = New Dictionary(Of String, String()) From {
@@ -99,6 +111,16 @@ Public Class BatchTests
         page.Click("btnAddNillBatchDetails", "rptNillBatchdetails$ctl01$txtPLQty", "11")
         Assert.Equal({"Item Loose Qty Cannot be greater than Breakable Qty"}, page.Messages())
         Assert.Contains("RemNill();", page.Html)
+    End Sub
+
+    <Fact>
+    Public Sub CloseButtonsCloseTheNillPopupThenTheBatchPopupForGood()
+        Dim page As PageClient = OpenBatches(PageClient.SignIn(), "I004").Click("btnNillBatch")
+        page.ClickImage("btnNillBatchClose")
+        Assert.DoesNotContain("id=""divNillBatchDetails""", page.Html)
+        Assert.Contains("id=""divBatchDetails""", page.Html)
+        page.ClickImage("btnBatchClose").Click("btSave")
+        Assert.DoesNotContain("id=""divBatchDetails""", page.Html)
     End Sub
 
     <Fact>
