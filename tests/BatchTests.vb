@@ -29,16 +29,19 @@ Public Class BatchTests
     Public Sub BatchLineAddedEditedInPlaceDeletedAndFooterCleared()
         Dim page As PageClient = OpenBatches(PageClient.SignIn(), "I001")
         Dim stocked As Integer = page.Names("txtBatch").Count
-        AddBatchLine(page, "txtFootBatch", "NEW1", "txtFootPLQty", "5")
+        AddBatchLine(page, "txtFootBatch", "NEW1", "txtFootPLQty", "5", "cmbPurType", "B", "cmbMrpType", "P")
         Assert.Equal(stocked + 1, page.Names("txtBatch").Count)
         Assert.Equal("NEW1", page.Value(Row(stocked + 1, "txtBatch")))
-        Assert.Equal("N", page.Value(Row(stocked + 1, "hidPurType")))
+        Assert.Equal("B", page.Value(Row(stocked + 1, "hidPurType")))
 
         page.ClickImage(Row(stocked + 1, "imgEdit"))
         Assert.Equal("NEW1", page.Value("txtFootBatch"))
         page.ClickImage(page.Beside("txtFootBatch", "imgAdd"), "txtFootPQty", "6")
         Assert.Equal(stocked + 1, page.Names("txtBatch").Count)
         Assert.Equal("6", page.Value(Row(stocked + 1, "txtPQty")))
+        Assert.Equal("B", page.Value(Row(stocked + 1, "hidPurType")))
+        Assert.Equal("P", page.Value(Row(stocked + 1, "hidMrpType")))
+        Assert.Contains("<option selected=""selected"" value=""B"">Box</option>", page.Html)
 
         AddBatchLine(page, "txtFootBatch", "NEW2")
         page.ClickImage(Row(stocked + 1, "imgDelete"))
@@ -49,18 +52,6 @@ Public Class BatchTests
         Assert.Equal("", page.Value("txtFootBatch"))
         Assert.Equal(Date.Today.AddDays(1).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), page.Value("txtFootExpDate"))
         Assert.Equal("1.80", page.Value("txtFootRate"))
-    End Sub
-
-    <Fact>
-    Public Sub BoxAndPackTypesShownOnTheRowAndKeptThroughItsEdit()
-        Dim page As PageClient = OpenBatches(PageClient.SignIn(), "I001")
-        Dim stocked As Integer = page.Names("txtBatch").Count
-        AddBatchLine(page, "cmbPurType", "B", "cmbMrpType", "P")
-        page.ClickImage(Row(stocked + 1, "imgEdit"))
-        page.ClickImage(page.Beside("txtFootBatch", "imgAdd"))
-        Assert.Equal("B", page.Value(Row(stocked + 1, "hidPurType")))
-        Assert.Equal("P", page.Value(Row(stocked + 1, "hidMrpType")))
-        Assert.Contains("<option selected=""selected"" value=""B"">Box</option>", page.Html)
     End Sub
 
     <Fact>
