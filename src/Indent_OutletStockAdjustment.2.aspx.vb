@@ -90,7 +90,7 @@ Partial Class Indent_OutletStockAdjustment
                         ' Now and is rejected.
                         If dtExpDate < System.DateTime.Now Then
                             _genfun.RunScript(Me, "ShowError('Warning','Expiry Date should be greater than Current ')", False)
-                            CType(FooterCtrl.FindControl("txtExpDate"), HtmlInputText).Focus()
+                            CType(FooterCtrl.FindControl("txtFootExpDate"), HtmlInputText).Focus()
                             Exit Sub
                         End If
                     End If
@@ -145,7 +145,7 @@ Partial Class Indent_OutletStockAdjustment
                     End If
                     If CType(FooterCtrl.FindControl("hdnStCode"), HtmlInputHidden).Value = "" Or CType(FooterCtrl.FindControl("txtFootStore"), HtmlInputText).Value.Length = 0 Then
                         _genfun.RunScript(Me, "ShowError('Warning','Store Cannot be Blank.');", False)
-                        CType(FooterCtrl.FindControl("txtFootTax"), HtmlInputText).Focus()
+                        CType(FooterCtrl.FindControl("txtFootStore"), HtmlInputText).Focus()
                         Exit Sub
                     End If
                     FooterCtrl = Nothing
@@ -248,7 +248,7 @@ Partial Class Indent_OutletStockAdjustment
                     ' An existing line is updated in place only when both its SLNO and its trimmed
                     ' batch match the footer. BATCH was stored trimmed during the rebuild, so the
                     ' footer batch is trimmed here too.
-                    If tblRepeater.Select("SLNO='" & hdnSlnoVal & "' AND BATCH='" & CType(FooterCtrl2.FindControl("txtFootBatch"), HtmlInputText).Value.Trim() & "'  ").Count > 0 Then
+                    If tblRepeater.Select("SLNO='" & hdnSlnoVal & "' AND BATCH='" & CType(FooterCtrl2.FindControl("txtFootBatch"), HtmlInputText).Value.Trim().Replace("'", "''") & "'  ").Count > 0 Then
                         ' This takes the first row with the footer's SLNO. SLNO values are unique
                         ' after the renumbering rebuild.
                         dtrow = tblRepeater.Select("SLNO='" & CType(FooterCtrl2.FindControl("hdnSlno"), HtmlInputHidden).Value & "'").FirstOrDefault
@@ -325,10 +325,10 @@ Partial Class Indent_OutletStockAdjustment
                     dtrow("ITN_LOOSE") = Val(CType(FooterCtrl2.FindControl("txtFootLQty"), HtmlInputText).Value)
                     ' ITC_TYPE ends as the footer dropdown's value.
                     dtrow("ITC_TYPE") = CType(FooterCtrl2.FindControl("ddlFootAdjustType"), DropDownList).SelectedValue
-                    ' A new row is appended only when no rebuilt row already carries the footer's
-                    ' SLNO. On an edit, dtrow came from Select and already belongs to tblRepeater,
-                    ' and adding it again would throw.
-                    If tblRepeater.Select(" SLNO='" & CType(FooterCtrl2.FindControl("hdnSlno"), HtmlInputHidden).Value.Trim & "'  ").Count = 0 Then
+                    ' A new row is appended only when dtrow is not in tblRepeater yet. On an edit,
+                    ' dtrow came from Select and already belongs to tblRepeater, and adding it again
+                    ' would throw.
+                    If dtrow.RowState = DataRowState.Detached Then
                         tblRepeater.Rows.Add(dtrow)
                     End If
                     FooterCtrl2 = Nothing
@@ -386,7 +386,7 @@ Partial Class Indent_OutletStockAdjustment
                                 CType(FooterCtrl.FindControl("txtFootPQty"), HtmlInputText).Value = CType(rptBatchdetails.Items(i).FindControl("txtPQty"), HtmlInputText).Value
                                 CType(FooterCtrl.FindControl("txtFootPLQty"), HtmlInputText).Value = CType(rptBatchdetails.Items(i).FindControl("txtPLQty"), HtmlInputText).Value
                                 CType(FooterCtrl.FindControl("txtFootRemarks"), HtmlTextArea).Value = CType(rptBatchdetails.Items(i).FindControl("txtRemarks"), HtmlTextArea).Value
-                                CType(FooterCtrl.FindControl("ddlFootAdjustType"), DropDownList).SelectedItem.Value = CType(rptBatchdetails.Items(i).FindControl("ddlAdjustType"), DropDownList).SelectedItem.Value
+                                CType(FooterCtrl.FindControl("ddlFootAdjustType"), DropDownList).SelectedValue = CType(rptBatchdetails.Items(i).FindControl("ddlAdjustType"), DropDownList).SelectedItem.Value
                                 CType(FooterCtrl.FindControl("cmbMrpType"), HtmlSelect).Value = CType(rptBatchdetails.Items(i).FindControl("cmbMrpType"), HtmlSelect).Value
                                 CType(FooterCtrl.FindControl("cmbPurType"), HtmlSelect).Value = CType(rptBatchdetails.Items(i).FindControl("cmbPurType"), HtmlSelect).Value
                                 FooterCtrl = Nothing

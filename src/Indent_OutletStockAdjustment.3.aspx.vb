@@ -146,10 +146,16 @@ Partial Class Indent_OutletStockAdjustment
 
 
             If FromDate <> "" Then
-                _genfun.ConvertToDate(FromDate, StartDate, "dd/MM/yyyy")
+                If _genfun.ConvertToDate(FromDate, StartDate, "dd/MM/yyyy") = False Then
+                    _genfun.RunScript(Me, "ShowError('Warning','Error in From Date')", False)
+                    Exit Sub
+                End If
             End If
             If ToDate <> "" Then
-                _genfun.ConvertToDate(ToDate, EndDate, "dd/MM/yyyy")
+                If _genfun.ConvertToDate(ToDate, EndDate, "dd/MM/yyyy") = False Then
+                    _genfun.RunScript(Me, "ShowError('Warning','Error in To Date')", False)
+                    Exit Sub
+                End If
             End If
 
             ' The warning is shown but the query still runs with the reversed range.

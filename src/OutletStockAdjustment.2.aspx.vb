@@ -122,9 +122,9 @@ Partial Class Indent_OutletStockAdjustment
                         rowDt("PLQTY") = Val(CType(.Items(IntCbo).FindControl("txtPLQty"), HtmlInputText).Value)
 
                         ' Both totals are in loose units, with a break quantity of zero counted as
-                        ' 1 so packs still count. Example: ITN_QTY 3, break qty 10, PQTY 2 and
-                        ' PLQTY 4 give ItmLQty 3*10+4 = 34 and ItmQty 2*10+4 = 24.
-                        ItmLQty = Val(rowDt("ITN_QTY")) * Val(IIf(rowDt("ITN_BREAKQTY") = 0, 1, rowDt("ITN_BREAKQTY"))) + Val(rowDt("PLQTY"))
+                        ' 1 so packs still count. Example: ITN_QTY 3, ITN_LOOSE 5, break qty 10,
+                        ' PQTY 2 and PLQTY 4 give ItmLQty 3*10+5 = 35 and ItmQty 2*10+4 = 24.
+                        ItmLQty = Val(rowDt("ITN_QTY")) * Val(IIf(rowDt("ITN_BREAKQTY") = 0, 1, rowDt("ITN_BREAKQTY"))) + Val(rowDt("ITN_LOOSE"))
                         ItmQty = Val(rowDt("PQTY")) * Val(IIf(rowDt("ITN_BREAKQTY") = 0, 1, rowDt("ITN_BREAKQTY"))) + Val(rowDt("PLQTY"))
 
                         ' Only short ("S") adjustments are capped by the stock total above. Excess

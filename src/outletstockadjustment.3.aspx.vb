@@ -446,7 +446,7 @@ Partial Class Indent_OutletStockAdjustment
             ' On an unexpected error the nill panel is made visible again and the error is only
             ' logged.
             divNillBatchDetails.Visible = True
-            _genfun.RunScript(Me, "$('#divNillBatchDetails').remove();$('#divBatchDetails').css('display','relative');", False)
+            _genfun.RunScript(Me, "$('#divNillBatchDetails').remove();$('#divBatchDetails').css('display','block');", False)
 
             _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
 

@@ -601,7 +601,7 @@ Partial Class Indent_OutletStockAdjustment
                     dtCatItem = cls.GetCategoryForItem(hdnItCode.Value)
                     Dim temphelp1 As String = "<table width='75%'>"
                     temphelp1 = temphelp1 & "<tr>"
-                    temphelp1 = temphelp1 & "<td style='color:black;'>Item :</td><td>" & HttpUtility.HtmlEncode(Convert.ToString(IIf(IsDBNull(dtCatItem.Rows(0).Item("MCC_DESC")), "", dtCatItem.Rows(0).Item("MCC_DESC")))) & "</td>"
+                    temphelp1 = temphelp1 & "<td style='color:black;'>Item :</td><td>" & HttpUtility.HtmlEncode(Convert.ToString(IIf(IsDBNull(dtCatItem.Rows(0).Item("ITC_DESC")), "", dtCatItem.Rows(0).Item("ITC_DESC")))) & "</td>"
                     temphelp1 = temphelp1 & "<td style='color:black;'>Alias :</td><td>" & HttpUtility.HtmlEncode(Convert.ToString(IIf(IsDBNull(dtCatItem.Rows(0).Item("ITC_ALIAS")), "", dtCatItem.Rows(0).Item("ITC_ALIAS")))) & "</td>"
                     temphelp1 = temphelp1 & "</tr>"
                     temphelp1 = temphelp1 & "<tr>"

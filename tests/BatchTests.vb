@@ -43,7 +43,14 @@ Public Class BatchTests
         Assert.Equal("P", page.Value(Row(stocked + 1, "hidMrpType")))
         Assert.Contains("<option selected=""selected"" value=""B"">Box</option>", page.Html)
 
+        ' Edit of a line set to Short: the footer's only option stays Excess. The footer still
+        ' points at NEW1 when another batch is added, which makes a new line.
+        page.ClickImage(Row(stocked + 1, "imgEdit"), Row(stocked + 1, "ddlAdjustType"), "S")
+        Assert.DoesNotContain("value=""S"">Excess", page.Html)
         AddBatchLine(page, "txtFootBatch", "NEW2")
+        Assert.Equal("NEW1", page.Value(Row(stocked + 1, "txtBatch")))
+        Assert.Equal("NEW2", page.Value(Row(stocked + 2, "txtBatch")))
+        Assert.Equal("E", page.Value(Row(stocked + 2, "ddlAdjustType")))
         page.ClickImage(Row(stocked + 1, "imgDelete"))
         Assert.Equal("NEW2", page.Value(Row(stocked + 1, "txtBatch")))
         Assert.Equal(CStr(stocked + 1), page.Value(Row(stocked + 1, "hidSlno")))
@@ -131,7 +138,9 @@ Public Class BatchTests
         Assert.Equal({"Adjustment quantity not entered"}, page.Messages())
         page.Click("btnAddBatchDetails", Row(1, "txtPLQty"), "11")
         Assert.Equal({"Item Loose Qty Cannot be greater than Breakable Qty"}, page.Messages())
-        page.Click("btnAddBatchDetails", Row(1, "txtPLQty"), "", Row(2, "txtPQty"), "100000", Row(2, "ddlAdjustType"), "S")
+        ' A short of the batch's whole stock and one loose piece more.
+        page.Click("btnAddBatchDetails", Row(1, "txtPLQty"), "", Row(2, "txtPQty"), page.Value(Row(2, "txtQty")),
+                   Row(2, "txtPLQty"), CStr(Number(page.Value(Row(2, "txtLQty"))) + 1), Row(2, "ddlAdjustType"), "S")
         Assert.Equal({"Qty Must be less than QOH,while adjusting to short"}, page.Messages())
         Assert.Empty(page.Names("RptrFootAdjBatch$ctl01$txtPQty"))
     End Sub

@@ -38,7 +38,7 @@ Public Class ItemListTests
         page.ClickImage("RptrAdjustItem$ctl01$btnViewBatch")
         Assert.Equal("I001", page.Value("hdnTempItemCode"))
         Assert.Equal("1", page.Value(Row(2, "txtPQty")))
-        Assert.Matches("Alias :</td><td>PCM500</td>", page.Html)
+        Assert.Matches("Item :</td><td>Paracetamol 500mg Tablet</td><td[^>]*>Alias :</td><td>PCM500</td>", page.Html)
         page.Click("btnAddBatchDetails", Row(2, "txtPQty"), "4")
         Assert.Equal("4", page.Value("RptrAdjustItem$ctl01$RptrAdjBatch$ctl02$txtPQty"))
         Assert.Equal("2", page.Value("RptrAdjustItem$ctl02$RptrAdjBatch$ctl01$txtPQty"))

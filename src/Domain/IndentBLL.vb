@@ -64,7 +64,7 @@ Namespace Cylaza.Mediware.CAS.Domain
         End Function
 
         Public Function GetCategoryForItem(ByVal itemCode As String) As DataTable
-            Return Query("SELECT C.MCC_DESC, I.ITC_ALIAS FROM ITEM I LEFT JOIN CATEGORY C ON C.MCC_CODE = I.MCC_CODE WHERE I.IT_CODE = @item", "@item", itemCode)
+            Return Query("SELECT I.ITC_DESC, C.MCC_DESC, I.ITC_ALIAS FROM ITEM I LEFT JOIN CATEGORY C ON C.MCC_CODE = I.MCC_CODE WHERE I.IT_CODE = @item", "@item", itemCode)
         End Function
 
         ''' <summary>
