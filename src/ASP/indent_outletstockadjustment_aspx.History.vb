@@ -330,61 +330,61 @@ Partial Public Class indent_outletstockadjustment_aspx
         __ctrl.Attributes.Add("class", "LGBorder")
         __ctrl.Attributes.Add("style", "width: 98%;" & ChrW(13) & ChrW(10) & "                    overflow: auto; height: 85%; position: absolute;" & ChrW(13) & ChrW(10) & "                    top: 4em; margin-left: 1.5%; border: solid 1px; border-color: #B18D5F;display: none;")
         Dim __ctrl1 As Global.System.Web.UI.WebControls.ImageButton
-        Dim __ctrl2 As Global.System.Web.UI.HtmlControls.HtmlInputButton
-        Dim __ctrl3 As Global.System.Web.UI.HtmlControls.HtmlInputButton
-        Dim __ctrl4 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-        Dim __ctrl6 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrl2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrl3 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrl4 As Global.System.Web.UI.HtmlControls.HtmlInputText
+        Dim __ctrl5 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrl6 As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl7 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
         Dim __ctrl8 As Global.System.Web.UI.HtmlControls.HtmlInputText
         Dim __ctrl9 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
         Dim __ctrl10 As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __ctrl13 As Global.System.Web.UI.HtmlControls.HtmlInputText
-        Dim __ctrl15 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-        Dim __ctrl16 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim __ctrl12 As Global.System.Web.UI.HtmlControls.HtmlInputButton
+        Dim __ctrl13 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    <div id=""Div4"" style=""position: absolute;background-color: rgb(211, 71, 27);z-index: 35;right: 0px;top: 0.4em;right:0.4em;"">" & ChrW(13) & ChrW(10) & "                        "))
         __ctrl1 = Me.__BuildControlbtnAdjHistory
         __parser.AddParsedSubObject(__ctrl1)
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    </div>" & ChrW(13) & ChrW(10) & "                    <h1 class=""TitleDisplay"" style=""position: absolute; width: 98.2%; margin-top: 0%;"">" & ChrW(13) & ChrW(10) & "                        "))
-        __ctrl6 = Me.__BuildControldiv1
-        __parser.AddParsedSubObject(__ctrl6)
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(40832, 296, True))
-        __ctrl7 = Me.__BuildControlSpan1
-        __parser.AddParsedSubObject(__ctrl7)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl8 = Me.__BuildControltxtFrmDate
-
-        __parser.AddParsedSubObject(__ctrl8)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl9 = Me.__BuildControlSpan2
-
-        __parser.AddParsedSubObject(__ctrl9)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl10 = Me.__BuildControltxtToDate
-
-        __parser.AddParsedSubObject(__ctrl10)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl15 = Me.__BuildControlSpan4
-        __parser.AddParsedSubObject(__ctrl15)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl13 = Me.__BuildControltxtItemAlias
-        __parser.AddParsedSubObject(__ctrl13)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl16 = Me.__BuildControlSpan5
-        __parser.AddParsedSubObject(__ctrl16)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl11 = Me.__BuildControltxtItemDesc
-        __parser.AddParsedSubObject(__ctrl11)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl2 = Me.__BuildControlbtnSearchHistory
+        __ctrl2 = Me.__BuildControldiv1
         __parser.AddParsedSubObject(__ctrl2)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
-        __ctrl3 = Me.__BuildControlbtnSearchClear
+        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(40832, 296, True))
+        __ctrl3 = Me.__BuildControlSpan1
         __parser.AddParsedSubObject(__ctrl3)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                </td>" & ChrW(13) & ChrW(10) & "                            </tr>" & ChrW(13) & ChrW(10) & "                        </table>" & ChrW(13) & ChrW(10) & "                        "))
-        __ctrl4 = Me.__BuildControl__control283
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl4 = Me.__BuildControltxtFrmDate
 
         __parser.AddParsedSubObject(__ctrl4)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl5 = Me.__BuildControlSpan2
+
+        __parser.AddParsedSubObject(__ctrl5)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl6 = Me.__BuildControltxtToDate
+
+        __parser.AddParsedSubObject(__ctrl6)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl7 = Me.__BuildControlSpan4
+        __parser.AddParsedSubObject(__ctrl7)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl8 = Me.__BuildControltxtItemAlias
+        __parser.AddParsedSubObject(__ctrl8)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl9 = Me.__BuildControlSpan5
+        __parser.AddParsedSubObject(__ctrl9)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl10 = Me.__BuildControltxtItemDesc
+        __parser.AddParsedSubObject(__ctrl10)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl11 = Me.__BuildControlbtnSearchHistory
+        __parser.AddParsedSubObject(__ctrl11)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __ctrl12 = Me.__BuildControlbtnSearchClear
+        __parser.AddParsedSubObject(__ctrl12)
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                </td>" & ChrW(13) & ChrW(10) & "                            </tr>" & ChrW(13) & ChrW(10) & "                        </table>" & ChrW(13) & ChrW(10) & "                        "))
+        __ctrl13 = Me.__BuildControl__control283
+
+        __parser.AddParsedSubObject(__ctrl13)
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    </div>" & ChrW(13) & ChrW(10) & "                "))
         Return __ctrl
     End Function
