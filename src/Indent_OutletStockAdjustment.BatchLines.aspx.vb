@@ -13,10 +13,10 @@ Partial Class Indent_OutletStockAdjustment
     ''' one line. ClearTxt resets the footer.
     ''' </summary>
     Protected Sub rptBatchdetails_ItemCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles rptBatchdetails.ItemCommand
-        Dim dtrow As DataRow : Dim tblRepeater As New DataTable : Dim dtFooter As New DataTable
+        Dim dtrow As DataRow : Dim tblRepeater As New DataTable
         Dim dtDocDate As Date : Dim dtExpDate As Date : Dim slno As Integer = 0
-        Dim docdate As String = "" : Dim expdate As String = "" : Dim ival As Integer : Dim TextBatchVal As String : Dim hdnSlnoVal As String
-        Dim i As Integer : Dim K As Integer
+        Dim docdate As String = "" : Dim expdate As String = "" : Dim TextBatchVal As String : Dim hdnSlnoVal As String
+        Dim i As Integer
         Try
             ' Columns are added without a type, so every value is stored as a string. That is why
             ' SLNO filters quote their values. The column names must match the names used in the

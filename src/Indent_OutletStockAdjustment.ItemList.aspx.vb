@@ -17,10 +17,6 @@ Partial Class Indent_OutletStockAdjustment
         Dim dtCatItem As New DataTable
         Dim dtBatch As New DataTable
         Dim drCatItem As DataRow
-        Dim upditemcode As String
-        Dim dtAdj As DataTable
-        Dim drAdj As DataRow
-        Dim remove As Integer = 0
         Dim slno As Integer = 0
         Dim footItCode As String
         Dim dtAdjBatch As DataTable

@@ -111,7 +111,6 @@ Partial Class Indent_OutletStockAdjustment
     ''' </summary>
     Protected Sub btnAddNillBatchDetails_ServerClick(sender As Object, e As EventArgs) Handles btnAddNillBatchDetails.ServerClick
         Dim _Dt As New DataTable
-        Dim _Color As String
         Dim _ExpDt As String
         Dim _DocDt As String
         Dim Dr As DataRow
@@ -473,8 +472,7 @@ Partial Class Indent_OutletStockAdjustment
             _genfun.RunScript(Me, "ShowError('Warning','Add Any Item');", False)
             Exit Sub
         End If
-        Dim result As New Object
-        result = SaveData()
+        Dim result As Object = SaveData()
         ' SaveData returns either a Boolean (saved or not) or a String message that is shown as a
         ' warning. Any other result shows nothing.
         If TypeOf result Is Boolean Then

@@ -14,11 +14,7 @@ Partial Class Indent_OutletStockAdjustment
     Public Function SaveData()
         Dim objBLL As IndentBLL = New IndentBLL()
         Dim objData As StockAdjustmentDto = New StockAdjustmentDto
-        Dim dtOutput As DataTable = New DataTable
         Dim Remarks As String = ""
-        Dim StDate As Date
-        Dim StExpDate As Date
-        Dim StChlnDate As Date
         Dim Result As Object
         Dim RptrAdjBatch As Repeater
         Dim RptrItemAdjBatch As RepeaterItem
@@ -190,9 +186,8 @@ Partial Class Indent_OutletStockAdjustment
             ' Cancelling runs only for this action state. hdnSerial carries the serial of the
             ' adjustment to cancel.
             If hdnActionState.Value = "CancelMasterEntry" Then
-                Dim Result As New Object
                 Dim indentBLL As IndentBLL = New IndentBLL()
-                Result = indentBLL.CancelStockAdj(hdnSerial.Value, "")
+                Dim Result As Object = indentBLL.CancelStockAdj(hdnSerial.Value, "")
                 ' CancelStockAdj returns either a Boolean or a status string. Strings other than
                 ' "CANCEL" and "NOSTOCK" show no message.
                 If TypeOf Result Is Boolean Then
@@ -377,21 +372,19 @@ Partial Class Indent_OutletStockAdjustment
     End Function
     ''' <summary>
     ''' Converts a value entered per box ("B"), per pack ("P") or per unit ("N") to per unit.
-    ''' PcakQty receives the item's pack figure and BoxQty its strip figure. Quantities multiply: 3
-    ''' boxes with pack 10 and strip 2 give 60 units. Rates divide: 120 per box gives 120 / 10 / 2 =
-    ''' 6 per unit. Any other type code returns 0.
+    ''' Quantities multiply: 3 boxes with pack 10 and strip 2 give 60 units. Rates divide: 120 per
+    ''' box gives 120 / 10 / 2 = 6 per unit. Any other type code returns 0.
     ''' </summary>
-    Private Function QtyAndRateTypeConvertion(ByVal value As Double, ByVal valType As String, ByVal PcakQty As Integer, ByVal BoxQty As Integer, ByVal ConvertionFor As String) As Double
-        Dim stringvalue As Double = 0
-        Dim doubleValue As Double
+    Private Function QtyAndRateTypeConvertion(ByVal value As Double, ByVal valType As String, ByVal PackQty As Integer, ByVal StripQty As Integer, ByVal ConvertionFor As String) As Double
+        Dim convertedValue As Double = 0
         If ConvertionFor.ToUpper = "QTY" Then
             Select Case valType
                 Case "B"
-                    stringvalue = value * PcakQty * BoxQty
+                    convertedValue = value * PackQty * StripQty
                 Case "P"
-                    stringvalue = value * PcakQty
+                    convertedValue = value * PackQty
                 Case "N"
-                    stringvalue = value
+                    convertedValue = value
             End Select
         ElseIf ConvertionFor.ToUpper = "RATE" Then
             Select Case valType
@@ -400,15 +393,14 @@ Partial Class Indent_OutletStockAdjustment
                     ' grouping off, so "1234.50" converts back to a Double. With grouping on, the
                     ' comma in "1,234.50" would break that conversion. An empty hidQtyRound gives
                     ' Val 0, which rounds rates to whole numbers.
-                    stringvalue = FormatNumber((value / PcakQty) / BoxQty, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
+                    convertedValue = FormatNumber((value / PackQty) / StripQty, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
                 Case "P"
-                    stringvalue = FormatNumber(value / PcakQty, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
+                    convertedValue = FormatNumber(value / PackQty, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
                 Case "N"
-                    stringvalue = FormatNumber(value, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
+                    convertedValue = FormatNumber(value, Val(hidQtyRound.Value), TriState.True, TriState.False, TriState.False)
             End Select
         End If
-        doubleValue = stringvalue
-        Return doubleValue
+        Return convertedValue
     End Function
 
 End Class
