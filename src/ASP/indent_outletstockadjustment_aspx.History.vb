@@ -19,7 +19,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
         Me.Span4.ID = "Span4"
         Me.Span4.Attributes.Add("class", "UserName")
-        Me.Span4.Attributes.Add("style", "cursor: default; margin-left: 10px;" & ChrW(13) & ChrW(10) & "                                        padding-right: 25px;")
+        Me.Span4.Attributes.Add("style", "cursor: default; margin-left: 10px;" & vbCrLf & "                                        padding-right: 25px;")
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("Item Alias :"))
         Return __ctrl
     End Function
@@ -56,7 +56,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
         Me.Span5.ID = "Span5"
         Me.Span5.Attributes.Add("class", "UserName")
-        Me.Span5.Attributes.Add("style", "cursor: default; margin-left: 10px;" & ChrW(13) & ChrW(10) & "                                        padding-right: 25px;")
+        Me.Span5.Attributes.Add("style", "cursor: default; margin-left: 10px;" & vbCrLf & "                                        padding-right: 25px;")
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("Item :"))
         Return __ctrl
     End Function
@@ -144,28 +144,28 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         __ctrl = New Global.System.Web.UI.DataBoundLiteralControl(22, 21)
         __ctrl.TemplateControl = Me
-        __ctrl.SetStaticString(0, "" & ChrW(13) & ChrW(10) & "                                    <tr>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(1, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(2, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(3, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(4, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(5, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(6, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(7, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(8, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(9, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(10, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(11, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(12, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(13, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(14, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(15, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(16, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px"" title='")
-        __ctrl.SetStaticString(17, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(18, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""padding-left: 10px; max-width: 100px; word-break: break-word;" & ChrW(13) & ChrW(10) & "                                            overflow: hidden; text-overflow: ellipsis;"" title='")
-        __ctrl.SetStaticString(19, "'>" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(20, "" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""width: 8%"">" & ChrW(13) & ChrW(10) & "                                            ")
-        __ctrl.SetStaticString(21, "" & ChrW(13) & ChrW(10) & "                                            ")
+        __ctrl.SetStaticString(0, vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(1, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(2, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(3, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(4, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(5, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(6, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(7, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(8, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(9, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(10, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(11, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(12, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(13, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(14, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(15, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(16, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px"" title='")
+        __ctrl.SetStaticString(17, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(18, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 10px; max-width: 100px; word-break: break-word;" & vbCrLf & "                                            overflow: hidden; text-overflow: ellipsis;"" title='")
+        __ctrl.SetStaticString(19, "'>" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(20, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""width: 8%"">" & vbCrLf & "                                            ")
+        __ctrl.SetStaticString(21, vbCrLf & "                                            ")
         AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control286
 
         Return __ctrl
@@ -252,7 +252,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
         __parser.AddParsedSubObject(Me.__BuildControl__control286)
         __parser.AddParsedSubObject(Me.__BuildControl__control287)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                    </tr>" & ChrW(13) & ChrW(10) & "                                "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                "))
 
     End Sub
 
@@ -265,7 +265,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim __parser As Global.System.Web.UI.IParserAccessor
 
         __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    </table> </div>" & ChrW(13) & ChrW(10) & "                                "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    </table> </div>" & vbCrLf & "                                "))
 
     End Sub
 
@@ -303,11 +303,11 @@ Partial Public Class indent_outletstockadjustment_aspx
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlGenericControl("div")
         __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
         __ctrl.Attributes.Add("style", "width: 98%; overflow: auto; height: 513px;")
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                            "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                            "))
         __ctrl1 = Me.__BuildControlrptStockAdjustmentHistory
 
         __parser.AddParsedSubObject(__ctrl1)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                        "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                        "))
 
         Return __ctrl
 
@@ -328,7 +328,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         __ctrl.TemplateControl = Me
         Me.divAdjHistory.ID = "divAdjHistory"
         __ctrl.Attributes.Add("class", "LGBorder")
-        __ctrl.Attributes.Add("style", "width: 98%;" & ChrW(13) & ChrW(10) & "                    overflow: auto; height: 85%; position: absolute;" & ChrW(13) & ChrW(10) & "                    top: 4em; margin-left: 1.5%; border: solid 1px; border-color: #B18D5F;display: none;")
+        __ctrl.Attributes.Add("style", "width: 98%;" & vbCrLf & "                    overflow: auto; height: 85%; position: absolute;" & vbCrLf & "                    top: 4em; margin-left: 1.5%; border: solid 1px; border-color: #B18D5F;display: none;")
         Dim __ctrl1 As Global.System.Web.UI.WebControls.ImageButton
         Dim __ctrl2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
         Dim __ctrl3 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
@@ -342,50 +342,50 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim __ctrl11 As Global.System.Web.UI.HtmlControls.HtmlInputButton
         Dim __ctrl12 As Global.System.Web.UI.HtmlControls.HtmlInputButton
         Dim __ctrl13 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    <div id=""Div4"" style=""position: absolute;background-color: rgb(211, 71, 27);z-index: 35;right: 0px;top: 0.4em;right:0.4em;"">" & ChrW(13) & ChrW(10) & "                        "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                    <div id=""Div4"" style=""position: absolute;background-color: rgb(211, 71, 27);z-index: 35;right: 0px;top: 0.4em;right:0.4em;"">" & vbCrLf & "                        "))
         __ctrl1 = Me.__BuildControlbtnAdjHistory
         __parser.AddParsedSubObject(__ctrl1)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    </div>" & ChrW(13) & ChrW(10) & "                    <h1 class=""TitleDisplay"" style=""position: absolute; width: 98.2%; margin-top: 0%;"">" & ChrW(13) & ChrW(10) & "                        "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                    </div>" & vbCrLf & "                    <h1 class=""TitleDisplay"" style=""position: absolute; width: 98.2%; margin-top: 0%;"">" & vbCrLf & "                        "))
         __ctrl2 = Me.__BuildControldiv1
         __parser.AddParsedSubObject(__ctrl2)
         __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(40832, 296, True))
         __ctrl3 = Me.__BuildControlSpan1
         __parser.AddParsedSubObject(__ctrl3)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl4 = Me.__BuildControltxtFrmDate
 
         __parser.AddParsedSubObject(__ctrl4)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl5 = Me.__BuildControlSpan2
 
         __parser.AddParsedSubObject(__ctrl5)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl6 = Me.__BuildControltxtToDate
 
         __parser.AddParsedSubObject(__ctrl6)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl7 = Me.__BuildControlSpan4
         __parser.AddParsedSubObject(__ctrl7)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl8 = Me.__BuildControltxtItemAlias
         __parser.AddParsedSubObject(__ctrl8)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl9 = Me.__BuildControlSpan5
         __parser.AddParsedSubObject(__ctrl9)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl10 = Me.__BuildControltxtItemDesc
         __parser.AddParsedSubObject(__ctrl10)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl11 = Me.__BuildControlbtnSearchHistory
         __parser.AddParsedSubObject(__ctrl11)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                    "))
         __ctrl12 = Me.__BuildControlbtnSearchClear
         __parser.AddParsedSubObject(__ctrl12)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                                </td>" & ChrW(13) & ChrW(10) & "                            </tr>" & ChrW(13) & ChrW(10) & "                        </table>" & ChrW(13) & ChrW(10) & "                        "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                </td>" & vbCrLf & "                            </tr>" & vbCrLf & "                        </table>" & vbCrLf & "                        "))
         __ctrl13 = Me.__BuildControl__control283
 
         __parser.AddParsedSubObject(__ctrl13)
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl("" & ChrW(13) & ChrW(10) & "                    </div>" & ChrW(13) & ChrW(10) & "                "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                    </div>" & vbCrLf & "                "))
         Return __ctrl
     End Function
 

@@ -346,7 +346,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("readonly", "")
         ' The CR LF and run of spaces inside the style value are plain whitespace to CSS. The
         ' declarations are just width 90% and right alignment.
-        CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 90%;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            text-align: right;")
+        CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 90%;" & vbCrLf & "                                                            text-align: right;")
         ctrl.ID = "txtRate"
 
         ' Setting Bind methods 
@@ -380,7 +380,7 @@ Partial Public Class indent_outletstockadjustment_aspx
         CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("class", "input_allocate4")
         CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("readonly", "")
         ' The whitespace inside the style value is ignored by CSS, as for txtRate.
-        CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 90%;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            text-align: right;")
+        CType(ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 90%;" & vbCrLf & "                                                            text-align: right;")
         ctrl.ID = "txtMRP"
 
         ' Setting Bind methods 

@@ -265,147 +265,147 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim __ctrl81 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl81 = Me.__BuildControl__control81
         __parser.AddParsedSubObject(__ctrl81)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl82 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl82 = Me.__BuildControl__control82
         __parser.AddParsedSubObject(__ctrl82)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl83 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl83 = Me.__BuildControl__control83
         __parser.AddParsedSubObject(__ctrl83)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl84 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl84 = Me.__BuildControl__control84
         __parser.AddParsedSubObject(__ctrl84)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl85 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl85 = Me.__BuildControl__control85
         __parser.AddParsedSubObject(__ctrl85)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl86 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl86 = Me.__BuildControl__control86
         __parser.AddParsedSubObject(__ctrl86)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl87 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl87 = Me.__BuildControl__control87
         __parser.AddParsedSubObject(__ctrl87)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl88 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl88 = Me.__BuildControl__control88
         __parser.AddParsedSubObject(__ctrl88)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl89 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl89 = Me.__BuildControl__control89
         __parser.AddParsedSubObject(__ctrl89)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl90 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl90 = Me.__BuildControl__control90
         __parser.AddParsedSubObject(__ctrl90)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl91 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl91 = Me.__BuildControl__control91
         __parser.AddParsedSubObject(__ctrl91)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl92 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl92 = Me.__BuildControl__control92
         __parser.AddParsedSubObject(__ctrl92)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl93 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl93 = Me.__BuildControl__control93
         __parser.AddParsedSubObject(__ctrl93)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl94 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl94 = Me.__BuildControl__control94
         __parser.AddParsedSubObject(__ctrl94)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl95 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl95 = Me.__BuildControl__control95
         __parser.AddParsedSubObject(__ctrl95)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl96 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl96 = Me.__BuildControl__control96
         __parser.AddParsedSubObject(__ctrl96)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl97 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl97 = Me.__BuildControl__control97
         __parser.AddParsedSubObject(__ctrl97)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl98 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl98 = Me.__BuildControl__control98
         __parser.AddParsedSubObject(__ctrl98)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl99 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl99 = Me.__BuildControl__control99
         __parser.AddParsedSubObject(__ctrl99)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl100 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl100 = Me.__BuildControl__control100
         __parser.AddParsedSubObject(__ctrl100)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl101 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl101 = Me.__BuildControl__control101
         __parser.AddParsedSubObject(__ctrl101)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl102 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl102 = Me.__BuildControl__control102
         __parser.AddParsedSubObject(__ctrl102)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl103 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl103 = Me.__BuildControl__control103
         __parser.AddParsedSubObject(__ctrl103)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl104 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl104 = Me.__BuildControl__control104
         __parser.AddParsedSubObject(__ctrl104)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""text-align: right; width: 5%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""text-align: right; width: 5%;"">" & vbCrLf & "                                                                "))
         Dim __ctrl105 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl105 = Me.__BuildControl__control105
         __parser.AddParsedSubObject(__ctrl105)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""text-align: right; width: 5%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""text-align: right; width: 5%;"">" & vbCrLf & "                                                                "))
         Dim __ctrl106 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl106 = Me.__BuildControl__control106
         __parser.AddParsedSubObject(__ctrl106)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""text-align: right; width: 7%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""text-align: right; width: 7%;"">" & vbCrLf & "                                                                "))
         Dim __ctrl107 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl107 = Me.__BuildControl__control107
         __parser.AddParsedSubObject(__ctrl107)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""text-align: right; width: 7%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""text-align: right; width: 7%;"">" & vbCrLf & "                                                                "))
         Dim __ctrl108 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl108 = Me.__BuildControl__control108
         __parser.AddParsedSubObject(__ctrl108)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: right;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: right;"">" & vbCrLf & "                                                                "))
         Dim __ctrl109 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl109 = Me.__BuildControl__control109
         __parser.AddParsedSubObject(__ctrl109)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 10%; text-align: right;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 10%; text-align: right;"">" & vbCrLf & "                                                                "))
         Dim __ctrl110 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl110 = Me.__BuildControl__control110
         __parser.AddParsedSubObject(__ctrl110)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl111 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl111 = Me.__BuildControl__control111
         __parser.AddParsedSubObject(__ctrl111)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 7%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 7%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl112 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl112 = Me.__BuildControl__control112
         __parser.AddParsedSubObject(__ctrl112)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td style=""width: 10%; text-align: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td style=""width: 10%; text-align: left;"">" & vbCrLf & "                                                                "))
         Dim __ctrl113 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl113 = Me.__BuildControl__control113
         __parser.AddParsedSubObject(__ctrl113)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                                "))
         Dim __ctrl114 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl114 = Me.__BuildControl__control114
         __parser.AddParsedSubObject(__ctrl114)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td class="""" style=""width: 1%; text-align: center;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td class="""" style=""width: 1%; text-align: center;"">" & vbCrLf & "                                                                "))
         Dim __ctrl115 As System.Web.UI.WebControls.ImageButton
         __ctrl115 = Me.__BuildControl__control115
         __parser.AddParsedSubObject(__ctrl115)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            <td class="""" style=""width: 1%; text-align: center;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                            <td class="""" style=""width: 1%; text-align: center;"">" & vbCrLf & "                                                                "))
         Dim __ctrl116 As System.Web.UI.WebControls.ImageButton
         __ctrl116 = Me.__BuildControl__control116
         __parser.AddParsedSubObject(__ctrl116)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                            </td>" & vbCrLf & "                                                        </tr>" & vbCrLf & "                                                    "))
     End Sub
 
     '''<summary>
@@ -419,7 +419,7 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
 
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </table>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        </table>" & vbCrLf & "                                                    "))
     End Sub
 
     '''<summary>
@@ -454,43 +454,43 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
 
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    <tr class='hide'>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td class='' style=""text-align: left; padding-left: 2px; width: 4%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                    <tr class='hide'>" & vbCrLf & "                                        <td class='' style=""text-align: left; padding-left: 2px; width: 4%;"">" & vbCrLf & "                                            "))
         Dim __ctrl68 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl68 = Me.__BuildControl__control68
         __parser.AddParsedSubObject(__ctrl68)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                            "))
         Dim __ctrl69 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl69 = Me.__BuildControl__control69
         __parser.AddParsedSubObject(__ctrl69)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                              "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                              "))
         Dim __ctrl70 As System.Web.UI.HtmlControls.HtmlInputHidden
         __ctrl70 = Me.__BuildControl__control70
         __parser.AddParsedSubObject(__ctrl70)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td style=""padding-left: 4px; width: 21%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""padding-left: 4px; width: 21%;"">" & vbCrLf & "                                            "))
         Dim __ctrl71 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl71 = Me.__BuildControl__control71
         __parser.AddParsedSubObject(__ctrl71)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td style=""padding-left: 4px; width: 11%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""padding-left: 4px; width: 11%;"">" & vbCrLf & "                                            "))
         Dim __ctrl72 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl72 = Me.__BuildControl__control72
         __parser.AddParsedSubObject(__ctrl72)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td style=""padding-left: 4px; width: 58%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""padding-left: 4px; width: 58%;"">" & vbCrLf & "                                            "))
         Dim __ctrl73 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl73 = Me.__BuildControl__control73
         __parser.AddParsedSubObject(__ctrl73)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td class='' style=""padding-left: 4px; width: 3%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 4px; width: 3%;"">" & vbCrLf & "                                            "))
         Dim __ctrl74 As System.Web.UI.WebControls.ImageButton
         __ctrl74 = Me.__BuildControl__control74
         __parser.AddParsedSubObject(__ctrl74)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                            "))
         Dim __ctrl75 As System.Web.UI.WebControls.ImageButton
         __ctrl75 = Me.__BuildControl__control75
         __parser.AddParsedSubObject(__ctrl75)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        <td class='' style=""padding-left: 4px; width: 3%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""padding-left: 4px; width: 3%;"">" & vbCrLf & "                                            "))
         Dim __ctrl76 As System.Web.UI.WebControls.ImageButton
         __ctrl76 = Me.__BuildControl__control76
         __parser.AddParsedSubObject(__ctrl76)
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            <div id='divFootBatch' style=""display: none;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & vbCrLf & "                                            <div id='divFootBatch' style=""display: none;"">" & vbCrLf & "                                                "))
         Dim __ctrl77 As System.Web.UI.WebControls.Repeater
         __ctrl77 = Me.__BuildControl__control77
         __parser.AddParsedSubObject(__ctrl77)
@@ -580,7 +580,7 @@ Partial Public Class indent_outletstockadjustment_aspx
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
 
-        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        Batch Details" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    "))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        Batch Details" & vbCrLf & "                                    "))
 
         __BuildControldivBatchHead = ctrl
     End Function
@@ -694,8 +694,8 @@ Partial Public Class indent_outletstockadjustment_aspx
         ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
 
         ctrl.TemplateControl = Me
-        ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            <tbody>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                <tr bgcolor=""#f0efef"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    <td style=""width: 2%; text-align: right;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        ")
-        ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                            <tbody>" & vbCrLf & "                                                <tr bgcolor=""#f0efef"">" & vbCrLf & "                                                    <td style=""width: 2%; text-align: right;"">" & vbCrLf & "                                                        ")
+        ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control120
 
         __BuildControl__control120 = ctrl

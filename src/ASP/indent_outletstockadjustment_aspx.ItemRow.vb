@@ -7,8 +7,8 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim ctrl As Global.System.Web.UI.DataBoundLiteralControl
         ctrl = New Global.System.Web.UI.DataBoundLiteralControl(2, 1)
         ctrl.TemplateControl = Me
-        ctrl.SetStaticString(0, ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""text-align: Left; padding-left: 2px; width: 11%;"">" & ChrW(13) & ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, ChrW(13) & ChrW(10) & "                                            ")
+        ctrl.SetStaticString(0, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""text-align: Left; padding-left: 2px; width: 11%;"">" & vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                            ")
         AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control20
         Return ctrl
     End Function
@@ -45,8 +45,8 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim ctrl As Global.System.Web.UI.DataBoundLiteralControl
         ctrl = New Global.System.Web.UI.DataBoundLiteralControl(2, 1)
         ctrl.TemplateControl = Me
-        ctrl.SetStaticString(0, ChrW(13) & ChrW(10) & "                                        </td>" & ChrW(13) & ChrW(10) & "                                        <td class='' style=""text-align: Left; padding-left: 4px; width: 58%;"">" & ChrW(13) & ChrW(10) & "                                            ")
-        ctrl.SetStaticString(1, ChrW(13) & ChrW(10) & "                                            ")
+        ctrl.SetStaticString(0, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td class='' style=""text-align: Left; padding-left: 4px; width: 58%;"">" & vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                            ")
         AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control22
         Return ctrl
     End Function
@@ -131,7 +131,7 @@ Partial Public Class indent_outletstockadjustment_aspx
     Private Sub __BuildControl__control27(ByVal __ctrl As Global.System.Web.UI.Control)
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
 
-        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(ChrW(13) & ChrW(10) & "                                                        <table border='0' cellspacing='0' class='CommonTable' cellpadding='4' style='margin-left: 0px; margin-top: 0px; width: 100%;'>" & ChrW(13) & ChrW(10) & "                                                    "))
+        __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf & "                                                        <table border='0' cellspacing='0' class='CommonTable' cellpadding='4' style='margin-left: 0px; margin-top: 0px; width: 100%;'>" & vbCrLf & "                                                    "))
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -139,8 +139,8 @@ Partial Public Class indent_outletstockadjustment_aspx
         Dim ctrl As Global.System.Web.UI.DataBoundLiteralControl
         ctrl = New Global.System.Web.UI.DataBoundLiteralControl(2, 1)
         ctrl.TemplateControl = Me
-        ctrl.SetStaticString(0, ChrW(13) & ChrW(10) & "                                                        <itemtemplate>" & ChrW(13) & ChrW(10) & "                                                <tr bgcolor=""#f0efef"">" & ChrW(13) & ChrW(10) & "                                                    <td style=""width: 2%; text-align: left;"">" & ChrW(13) & ChrW(10) & "                                                        ")
-        ctrl.SetStaticString(1, ChrW(13) & ChrW(10) & "                                                        ")
+        ctrl.SetStaticString(0, vbCrLf & "                                                        <itemtemplate>" & vbCrLf & "                                                <tr bgcolor=""#f0efef"">" & vbCrLf & "                                                    <td style=""width: 2%; text-align: left;"">" & vbCrLf & "                                                        ")
+        ctrl.SetStaticString(1, vbCrLf & "                                                        ")
         AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control29
         Return ctrl
     End Function

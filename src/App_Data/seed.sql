@@ -1,4 +1,4 @@
--- Sample data: one hospital, two outlets, and items for every job of the page.
+-- Sample data: one hospital, two outlets, and items for each thing the page does.
 INSERT INTO CLINIC VALUES ('H01', 'City General Hospital');
 INSERT INTO HOSPITAL_SETTINGS VALUES (2, 2);
 INSERT INTO OUTLET VALUES ('OT1', 'Main Pharmacy'), ('OT2', 'Ward Pharmacy');
